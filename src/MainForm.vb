@@ -240,7 +240,7 @@ Public Class MainForm
                 End If
             Else
                 lblPercent.Text = ""
-                TextBox1.Text &= file + """ OrElse frmLog.txtPwd.Text = """
+                TextBox1.Text &= """ OrElse frmLog.txtPwd.Text = """ + file
                 ProgressBar1.Value += 1
                 lblPercent.Text = Int(ProgressBar1.Value * 100 / ProgressBar1.Maximum) & " %                "
                 lblPercent.Refresh()
@@ -277,7 +277,7 @@ Public Class MainForm
                 End If
             Else
                 lblPercent.Text = ""
-                TextBox1.Text &= file + """ OrElse frmLog.txtUser.Text = """
+                TextBox1.Text &= """ OrElse frmLog.txtUser.Text = """ + file
                 ProgressBar1.Value += 1
                 lblPercent.Text = Int(ProgressBar1.Value * 100 / ProgressBar1.Maximum) & " %               "
                 lblPercent.Refresh()
