@@ -48,9 +48,9 @@ Public Class MainForm
 
 
     Private Sub btnGenerate_Click(sender As Object, e As EventArgs) Handles btnGenerate.Click
-        ' This string comparison is true for any non-empty text. Non-numeric text still makes
-        ' Integer.Parse throw a FormatException.
-        If txtTotal.Text > "" Then
+        ' Only a whole number above 0 generates: other text, like an empty box, adds nothing and
+        ' leaves the progress bar's range as it was.
+        If Integer.TryParse(txtTotal.Text, Nothing) AndAlso Integer.Parse(txtTotal.Text) > 0 Then
             Dim ID As Integer
             Integer.TryParse(txtReg.Text, ID)
             Dim TotalNumberOfRegs As Integer = Integer.Parse(txtTotal.Text)

@@ -47,9 +47,12 @@ Public Class MainFormTests
                 Assert.StartsWith(names(k) & "/" & passwords(k) & " Registrant Info: Name:", lines(k))
             Next
 
-            Generate(form, "")
-            Assert.Equal(3, form.flbUserNames.Items.Count)
-            Assert.Equal(3, form.flbPasswords.Items.Count)
+            ' Empty, non-numeric and negative counts add nothing.
+            For Each total In {"", "abc", "-3"}
+                Generate(form, total)
+                Assert.Equal(3, form.flbUserNames.Items.Count)
+                Assert.Equal(3, form.flbPasswords.Items.Count)
+            Next
         End Using
     End Sub
 
@@ -67,6 +70,8 @@ Public Class MainFormTests
         Using form = Shown()
             Generate(form, "3")
             Generate(form, "2")
+            ' A count of 0 adds nothing and leaves the bar's range for the export.
+            Generate(form, "0")
             Dim names = Listed(form.flbUserNames)
             Assert.Equal(5, names.Length)
             Assert.Equal(String.Join(vbCrLf, names), Exported(form.UserNamesToolStripMenuItem, "UserList.txt"))
