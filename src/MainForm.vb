@@ -6,8 +6,8 @@ Public Class MainForm
     Private alphS As String
     Private num As String
     Private sym As String
-    Private i As String
-    Private i2 As String
+    Private lastUserName As String
+    Private lastPassword As String
     Private n As Integer
 
     Private Class SecureRandom
@@ -156,9 +156,9 @@ Public Class MainForm
         ' TextBox1 serves as the buffer that collects one item per line before the file is
         ' written.
         TextBox1.Text = String.Empty
-        For Each file As String In flbUserNames.Items
+        For Each userName As String In flbUserNames.Items
             If TextBox1.Text = String.Empty Then
-                TextBox1.Text = file
+                TextBox1.Text = userName
                 ' Value wraps to 0 on reaching n, which keeps it within Maximum when the list
                 ' holds several batches of n items.
                 ProgressBar1.Value += 1
@@ -169,7 +169,7 @@ Public Class MainForm
                     lblPercent.Text = "Finished."
                 End If
             Else
-                TextBox1.Text &= ControlChars.NewLine & file
+                TextBox1.Text &= ControlChars.NewLine & userName
                 ProgressBar1.Value += 1
                 lblPercent.Text = Int(ProgressBar1.Value * 100 / ProgressBar1.Maximum) & " %          "
                 lblPercent.Refresh()
@@ -195,9 +195,9 @@ Public Class MainForm
         End If
         Dim Outfile As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments + "\Key\PassList.txt"
         TextBox1.Text = String.Empty
-        For Each file As String In flbPasswords.Items
+        For Each password As String In flbPasswords.Items
             If TextBox1.Text = String.Empty Then
-                TextBox1.Text = file
+                TextBox1.Text = password
                 ProgressBar1.Value += 1
                 lblPercent.Text = Int(ProgressBar1.Value * 100 / ProgressBar1.Maximum) & " %           "
                 lblPercent.Refresh()
@@ -206,7 +206,7 @@ Public Class MainForm
                     lblPercent.Text = "Finished."
                 End If
             Else
-                TextBox1.Text &= ControlChars.NewLine & file
+                TextBox1.Text &= ControlChars.NewLine & password
                 ProgressBar1.Value += 1
                 lblPercent.Text = Int(ProgressBar1.Value * 100 / ProgressBar1.Maximum) & " %           "
                 lblPercent.Refresh()
@@ -228,9 +228,9 @@ Public Class MainForm
         ProgressBar1.Visible = True
         Dim Outfile As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments + "\Key\PWDMod.txt"
         TextBox1.Text = String.Empty
-        For Each file As String In flbPasswords.Items
+        For Each password As String In flbPasswords.Items
             If TextBox1.Text = String.Empty Then
-                TextBox1.Text = file
+                TextBox1.Text = password
                 ProgressBar1.Value += 1
                 lblPercent.Text = Int(ProgressBar1.Value * 100 / ProgressBar1.Maximum) & " %                "
                 lblPercent.Refresh()
@@ -240,7 +240,7 @@ Public Class MainForm
                 End If
             Else
                 lblPercent.Text = ""
-                TextBox1.Text &= """ OrElse frmLog.txtPwd.Text = """ + file
+                TextBox1.Text &= """ OrElse frmLog.txtPwd.Text = """ + password
                 ProgressBar1.Value += 1
                 lblPercent.Text = Int(ProgressBar1.Value * 100 / ProgressBar1.Maximum) & " %                "
                 lblPercent.Refresh()
@@ -265,9 +265,9 @@ Public Class MainForm
         End If
         Dim Outfile As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments + "\Key\UnameMod.txt"
         TextBox1.Text = String.Empty
-        For Each file As String In flbUserNames.Items
+        For Each userName As String In flbUserNames.Items
             If TextBox1.Text = String.Empty Then
-                TextBox1.Text = file
+                TextBox1.Text = userName
                 ProgressBar1.Value += 1
                 lblPercent.Text = Int(ProgressBar1.Value * 100 / ProgressBar1.Maximum) & " %                "
                 lblPercent.Refresh()
@@ -277,7 +277,7 @@ Public Class MainForm
                 End If
             Else
                 lblPercent.Text = ""
-                TextBox1.Text &= """ OrElse frmLog.txtUser.Text = """ + file
+                TextBox1.Text &= """ OrElse frmLog.txtUser.Text = """ + userName
                 ProgressBar1.Value += 1
                 lblPercent.Text = Int(ProgressBar1.Value * 100 / ProgressBar1.Maximum) & " %               "
                 lblPercent.Refresh()
@@ -303,15 +303,15 @@ Public Class MainForm
         lblPercent.Text = ""
         lblPercent.Visible = True
         ProgressBar1.Visible = True
-        For Each files In flbUserNames.Items
-            i = files.ToString
+        For Each userName In flbUserNames.Items
+            lastUserName = userName.ToString
         Next
-        For Each filep In flbPasswords.Items
-            i2 = filep.ToString
+        For Each password In flbPasswords.Items
+            lastPassword = password.ToString
         Next
         ' One line per pair, for example "A3KQ9ZB/7QX2-B9KD-4MA1 Registrant Info: ..." with the
         ' contact fields left blank.
-        txtReg.AppendText(i + "/" + i2 + " Registrant Info: Name:      Address:      Email:    Purchase Date:    " + ControlChars.NewLine)
+        txtReg.AppendText(lastUserName + "/" + lastPassword + " Registrant Info: Name:      Address:      Email:    Purchase Date:    " + ControlChars.NewLine)
         ProgressBar1.Value = ProgressBar1.Value + 1
         lblPercent.Text = Int(ProgressBar1.Value * 100 / ProgressBar1.Maximum) & " %     "
         lblPercent.Refresh()

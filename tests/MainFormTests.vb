@@ -8,8 +8,8 @@ Imports Xunit
 
 Public Class MainFormTests
     Private Shared ReadOnly KeyFolder As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), "Key")
-    Private Const Name = "^[1-9A-Z]{7}$"
-    Private Const Password = "^[1-9A-Z]{4}-[1-9A-Z]{4}-[1-9A-Z]{4}$"
+    Private Const NamePattern = "^[1-9A-Z]{7}$"
+    Private Const PasswordPattern = "^[1-9A-Z]{4}-[1-9A-Z]{4}-[1-9A-Z]{4}$"
 
     Private Shared Function Shown() As MainForm
         Dim form As New MainForm()
@@ -39,8 +39,8 @@ Public Class MainFormTests
             Dim passwords = Listed(form.flbPasswords)
             Assert.Equal(3, names.Length)
             Assert.Equal(3, passwords.Length)
-            Assert.All(names, Sub(n) Assert.Matches(Name, n))
-            Assert.All(passwords, Sub(p) Assert.Matches(Password, p))
+            Assert.All(names, Sub(n) Assert.Matches(NamePattern, n))
+            Assert.All(passwords, Sub(p) Assert.Matches(PasswordPattern, p))
             Dim lines = form.txtReg.Lines.Where(Function(l) l <> "").ToArray()
             Assert.Equal(3, lines.Length)
             For k = 0 To 2
