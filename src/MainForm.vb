@@ -51,18 +51,13 @@ Public Class MainForm
         ' Only a whole number above 0 generates: other text, like an empty box, adds nothing and
         ' leaves the progress bar's range as it was.
         If Integer.TryParse(txtTotal.Text, Nothing) AndAlso Integer.Parse(txtTotal.Text) > 0 Then
-            Dim ID As Integer
-            Integer.TryParse(txtReg.Text, ID)
             Dim TotalNumberOfRegs As Integer = Integer.Parse(txtTotal.Text)
             ' Sets n and the bar Maximum from the same text, so the bar ends exactly at the number
             ' of pairs.
             SetUpProgress()
             Dim myNumGenerator As New SecureRandom()
             Dim i As Integer
-            Dim HasUserNameBeenUsed As Integer
             For i = 1 To TotalNumberOfRegs
-                'The availible lines from txtReg.Lines.Length should give an unduplicated number
-                HasUserNameBeenUsed = txtReg.Lines.Length
                 Dim UName As String = ""
                 Dim randomValue2 As Int32
                 Dim index2 As Integer
